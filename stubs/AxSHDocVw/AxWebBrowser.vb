@@ -13,7 +13,7 @@ Namespace AxSHDocVw
         Public Event CommandStateChange(ByVal sender As Object, ByVal e As DWebBrowserEvents2_CommandStateChangeEvent)
         Public Event ProgressChange(ByVal sender As Object, ByVal e As DWebBrowserEvents2_ProgressChangeEvent)
 
-        Private WithEvents Client As WebClient
+        Private WithEvents Client As New WebClient
         Private ReadOnly History As New List(Of String)
         Private Current As Integer = -1
         Private Document As String = ""
@@ -63,7 +63,7 @@ Namespace AxSHDocVw
         End Sub
 
         Public Sub Refresh2(ByVal level As Object)
-            Load(Current)
+            If Current >= 0 Then Load(Current)
         End Sub
 
         ''' <summary>
@@ -87,12 +87,13 @@ Namespace AxSHDocVw
         End Sub
 
         ''' <summary>
-        ''' Each load gets its own WebClient, since one WebClient can't start while another load ends.
+        ''' Each load gets its own WebClient, since one WebClient can't start while another load ends;
+        ''' the one before is cancelled and no longer heard.
         ''' </summary>
         Private Sub Load(ByVal index As Integer)
             Dim URL As String = History(index)
             Current = index
-            If Client IsNot Nothing Then Client.CancelAsync()
+            Client.CancelAsync()
             Client = New WebClient With {.Encoding = System.Text.Encoding.UTF8}
             Client.DownloadStringAsync(New Uri(URL), URL)
         End Sub
@@ -105,7 +106,7 @@ Namespace AxSHDocVw
         ''' A host that can't be reached gives the error's message as the document.
         ''' </summary>
         Private Sub Client_DownloadStringCompleted(ByVal sender As Object, ByVal e As DownloadStringCompletedEventArgs) Handles Client.DownloadStringCompleted
-            If e.Cancelled OrElse sender IsNot Client Then Return
+            If e.Cancelled Then Return
             Document = If(e.Error Is Nothing, e.Result, e.Error.Message)
             _LocationURL = CStr(e.UserState)
             Page.Text = Document
