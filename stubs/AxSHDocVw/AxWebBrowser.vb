@@ -1,3 +1,4 @@
+' Stand-in for AxSHDocVw.AxWebBrowser, the Internet Explorer WebBrowser ActiveX wrapper, which this machine can't have.
 ' AxSHDocVw の代役（スタブ）です。
 ' 本物の AxSHDocVw.AxWebBrowser は Internet Explorer の WebBrowser ActiveX コントロールのラッパーで、
 ' COM も Internet Explorer もない環境では手に入りません。ここにあるのは Form1 が使うメンバーだけです。
